@@ -133,10 +133,12 @@ Partial Friend Class Form1
 #End Region 
 
     ''' <summary>
-    ''' Each undo slot holds only the name of the step it records.
+    ''' Each undo slot holds the name of the step it records and the editor's text and caret.
     ''' </summary>
     Structure UndoRecent
         Dim UndoString As String    '直前処理の名前
+        Dim strText As String
+        Dim selStart As Integer
     End Structure
 
     ''' <summary>
