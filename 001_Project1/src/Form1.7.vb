@@ -537,18 +537,18 @@ Partial Friend Class Form1
 
         For I = 1 To Imagelist2.GetUpperBound(0)
             ' Flowchart file N goes to slot N - 1.
-            Imagelist2(I - 1) = New System.Drawing.Bitmap(A & "\フローチャート\" & CStr(I) & ".gif")
+            Imagelist2(I - 1) = New System.Drawing.Bitmap(A & "/フローチャート/" & CStr(I) & ".gif")
         Next I
 
 
         For I = 1 To Imagelist32.GetUpperBound(0)
             ' Animation file N goes to slot N, so the frame numbers used in MainLoop match file
             ' names. Slot 0 is not loaded.
-            Imagelist32(I) = New System.Drawing.Bitmap(A & "\アニメーション\" & CStr(I) & ".gif")
+            Imagelist32(I) = New System.Drawing.Bitmap(A & "/アニメーション/" & CStr(I) & ".gif")
         Next I
 
         For I = 1 To Imagelist4.GetUpperBound(0)
-            Imagelist4(I - 1) = New System.Drawing.Bitmap(A & "\ボール\" & CStr(I) & ".gif")
+            Imagelist4(I - 1) = New System.Drawing.Bitmap(A & "/ボール/" & CStr(I) & ".gif")
         Next I
 
         UndoPointer = 0
@@ -666,12 +666,13 @@ Partial Friend Class Form1
         Next I
 
         List1.Items.Clear()
-		A = Text1.Text
+		' The editor ends a typed line with LF alone under Mono, so every line end is made CR+LF.
+		A = Replace(Replace(Text1.Text, vbCrLf, vbLf), vbLf, vbCrLf)
 		LIST_CNT = Len(A)
 		
 		Do While LIST_CNT > 0
 			
-			' Splits only on CR+LF. A lone LF stays inside the line.
+			' Splits on CR+LF.
 			If Strings.Left(A, 2) <> vbCrLf Then
 				LIST_DATA = LIST_DATA & Strings.Left(A, 1)
 				LIST_CNT = LIST_CNT - 1
