@@ -236,7 +236,8 @@ EndSub:
 		
 		For I2 = 0 To D - 1
             If Op(I2) = "+" Then
-                Sp(I2) = Sp(I2) + Sp(I2 + 1)
+                ' Sp holds text, where + would join the digits, so both sides are read as numbers.
+                Sp(I2) = Val(Sp(I2)) + Val(Sp(I2 + 1))
                 For gazou = I2 + 1 To D
                     Sp(gazou) = Sp(gazou + 1)
                     Op(gazou - 1) = Op(gazou)
