@@ -300,7 +300,7 @@ Partial Friend Class Form1
                     End Select
                 Next
                 Moji = Mid(Moji, d, a - d + 1)
-                Shell(GetAppPath() & "\FunctionViewer.exe" & " " & Moji, AppWinStyle.NormalFocus)
+                Shell(GetAppPath() & "/FunctionViewer.exe" & " " & Moji, AppWinStyle.NormalFocus)
             End If
         Catch
             MessageBox.Show("取得に失敗しました")
@@ -781,5 +781,140 @@ L0:     MessageBox.Show("ファイルの読み込みに失敗しました", "フ
         Else
             If RunFlug = True Then RunFlug = False
         End If
+    End Sub
+
+    Private Sub Mnu_Tool_Recent_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Mnu_Tool_Recent.Click
+        If RecentFrm.Visible Then
+            RecentFrm.Hide()
+        Else
+            RecentFrm.Show()
+            RecentFrm.ReLocate()
+        End If
+        Mnu_Tool_Recent.Checked = RecentFrm.Visible
+    End Sub
+
+    Private Sub MNU_VIEW_MemoryView_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MNU_VIEW_MemoryView.Click
+        MemoryViewFrm.Show()
+    End Sub
+
+    Private Sub MNU_VIEW_HENSU_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MNU_VIEW_HENSU.Click
+        HensuViewFrm.Show()
+        HensuViewFrm.ReLocate()
+    End Sub
+
+    Private Sub Mnu_View_Printf_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Mnu_View_Printf.Click
+        PrintfFrm.Show()
+        PrintfFrm.ReLocate()
+    End Sub
+
+    Private Sub Mnu_View_FlowChart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Mnu_View_FlowChart.Click
+        ' The nine tables with the panels that show them in chart(), left to right as the panels
+        ' stand: the left mark, the chart and the right mark of each of the three columns.
+        Dim Tables()() As Short = {L_COUNT1, A_COUNT1, R_COUNT1, L_COUNT2, A_COUNT2, R_COUNT2, L_COUNT3, A_COUNT3, R_COUNT3}
+        Dim Cells() As Panel = {Picture4(0), Picture1(0), Picture5(0), Picture6(0), Picture2(0), Picture7(0), Picture8(0), Picture3(0), Picture9(0)}
+        Dim RowHeight As Integer = Picture1(1).Top - Picture1(0).Top
+        Dim Rows As New List(Of Integer)
+        Dim i, j As Integer
+
+        ' Only a listed program has filled the tables; a row is empty when all nine cells are 100.
+        If List1.Items.Count > 0 Then
+            For i = 0 To A_COUNT1.GetUpperBound(0)
+                For j = 0 To 8
+                    If Tables(j)(i) <> 100 Then
+                        Rows.Add(i)
+                        Exit For
+                    End If
+                Next j
+            Next i
+        End If
+
+        Dim Chart As New Bitmap(Cells(8).Right - Cells(0).Left, Math.Max(1, Rows.Count * RowHeight))
+        Dim g As Graphics = Graphics.FromImage(Chart)
+        g.Clear(Color.White)
+        For i = 0 To Rows.Count - 1
+            For j = 0 To 8
+                g.DrawImage(Imagelist2(Tables(j)(Rows(i)) - 1), Cells(j).Left - Cells(0).Left, i * RowHeight)
+            Next j
+        Next i
+        g.Dispose()
+
+        Dim Frm As New Form
+        Dim Pic As New PictureBox
+        Pic.Image = Chart
+        Pic.Size = Chart.Size
+        Frm.Controls.Add(Pic)
+        Frm.AutoScroll = True
+        Frm.FormBorderStyle = FormBorderStyle.SizableToolWindow
+        Frm.Text = "フローチャート全体表示"
+        Frm.ClientSize = New Size(Chart.Width + SystemInformation.VerticalScrollBarWidth, Math.Min(Chart.Height, Screen.PrimaryScreen.WorkingArea.Height - 40))
+        Frm.Show()
+    End Sub
+
+    Private Sub Mnu_Speed_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Mnu_Speed.Click
+        Dim strSpeed As String
+        strSpeed = InputBox("動作速度を入力してください（％）" & vbCrLf & "100 が標準、0 で待ち時間なし", "動作速度", CStr(Speed))
+        ' キャンセル
+        If strSpeed = "" Then Exit Sub
+        If IsNumeric(strSpeed) Then
+            Speed = CDbl(strSpeed)
+        Else
+            Call ErrorMessage("動作速度には数値を入力してください")
+        End If
+    End Sub
+
+    Private Sub Mnu_Tool_Font_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Mnu_Tool_Font.Click
+        FontDialog1.Font = Text1.Font
+        If FontDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            Text1.Font = FontDialog1.Font
+            List1.Font = FontDialog1.Font
+        End If
+    End Sub
+
+    Private Sub Mnu_Help_FuncView_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Mnu_Help_FuncView.Click
+        Shell(GetAppPath() & "/FunctionViewer.exe", AppWinStyle.NormalFocus)
+    End Sub
+
+    Private Sub Mnu_Help_Help_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Mnu_Help_Help.Click
+        MessageBox.Show("エディタにCのプログラムを書いてください。" & vbCrLf & vbCrLf & _
+                        "F5 : 最初から実行" & vbCrLf & _
+                        "F6 : ステップ実行（1行ずつ実行）" & vbCrLf & _
+                        "F7 : 停止" & vbCrLf & _
+                        "F1 : カーソル位置の語を Function Viewer で調べる", APPNAME)
+    End Sub
+
+    Private Sub Mnu_Help_About_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Mnu_Help_About.Click
+        MessageBox.Show(APPNAME & vbCrLf & "バージョン " & System.Reflection.Assembly.GetExecutingAssembly.GetName.Version.ToString(), "バージョン情報")
+    End Sub
+
+    Private Sub ToolBar1_ButtonClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ToolBarButtonClickEventArgs) Handles ToolBar1.ButtonClick
+        ' Each button does what the menu item of its tooltip does, while that item can be chosen.
+        Dim Item As MenuItem
+        Select Case e.Button.ToolTipText
+            Case "新規作成" : Item = Mnu_File_New
+            Case "開く" : Item = Mnu_File_Open
+            Case "上書き保存" : Item = Mnu_File_OverSave
+            Case "元に戻す" : Item = Mnu_Edit_Undo
+            Case "やり直し" : Item = Mnu_Edit_Redo
+            Case "実行 / 中断" : Item = MnuRun_Run
+            Case "停止" : Item = MnuRun_Stop
+            Case "コマ送り" : Item = MnuRun_KomaRun
+            Case "切り取り" : Item = Mnu_Edit_Cut
+            Case "コピー" : Item = Mnu_Edit_Copy
+            Case "貼り付け" : Item = Mnu_Edit_Paste
+            Case "MemoryView" : Item = MNU_VIEW_MemoryView
+            Case "履歴" : Item = Mnu_Tool_Recent
+            Case "変数状態詳細表示" : Item = MNU_VIEW_HENSU
+            Case "標準出力" : Item = Mnu_View_Printf
+            Case "サブウインドウ非表示"
+                RecentFrm.Hide()
+                HensuViewFrm.Hide()
+                PrintfFrm.Hide()
+                MemoryViewFrm.Hide()
+                Mnu_Tool_Recent.Checked = False
+                Exit Sub
+            Case Else
+                Exit Sub
+        End Select
+        If Item.Enabled And CType(Item.Parent, MenuItem).Enabled Then Item.PerformClick()
     End Sub
 End Class
