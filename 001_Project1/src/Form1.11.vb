@@ -275,8 +275,10 @@ Partial Friend Class Form1
 						Output = Chr(Asc(Mid(strPointer(c), 2, 1)))
 						If Mid(strPointer(c), 3, 2) <> "'" Then Exit Sub
 					Else
-						Output = strPointer(c)
+						' A variable gives its character code, which is printed as that character.
+						Output = Caluculate1(strPointer(c))
 						If Output = vbNullString Then Call ErrorMessage("変数" & strPointer(c) & "を参照できません")
+						Output = Chr(Output)
 					End If 
 					strPrintf = strPrintf & Output
 					i = i + 1
