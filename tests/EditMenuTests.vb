@@ -1,5 +1,3 @@
-Imports Project1
-
 ''' <summary>
 ''' 編集 > 元に戻す / やり直し / 切り取り / コピー / 貼り付け / すべて選択.
 ''' </summary>

@@ -1,6 +1,3 @@
-Imports System.IO
-Imports Project1
-
 ''' <summary>
 ''' ファイル > 新規作成 / 開く / 上書き保存 / 名前を付けて保存 / 最近使ったファイル / 終了.
 ''' </summary>

@@ -1,6 +1,3 @@
-Imports System.Reflection
-Imports Project1
-
 ''' <summary>
 ''' Starts Project1's main window the way its Sub Main does and drives it as a user would.
 ''' </summary>

@@ -1,5 +1,3 @@
-Imports Project1
-
 ''' <summary>
 ''' 実行 > 最初から実行 (F5) with C programs, as a user types them.
 ''' </summary>

@@ -1,6 +1,3 @@
-Imports System.IO
-Imports Project1
-
 ''' <summary>
 ''' 設定 > 動作速度 / エディタのフォント, ヘルプ > Function Viewer / ヘルプ / バージョン情報, and F1.
 ''' </summary>

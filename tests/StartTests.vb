@@ -1,5 +1,3 @@
-Imports Project1
-
 Public Class StartTests
 
     <Fact>

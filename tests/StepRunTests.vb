@@ -1,5 +1,3 @@
-Imports Project1
-
 ''' <summary>
 ''' 実行 > ステップ実行 (F6) and 停止 (F7).
 ''' </summary>

@@ -1,5 +1,3 @@
-Imports Project1
-
 ''' <summary>
 ''' The toolbar: each button does what its tooltip's menu item does, while that item is enabled.
 ''' </summary>

@@ -1,5 +1,3 @@
-Imports Project1
-
 ''' <summary>
 ''' 表示 > 履歴 / MemoryView / 変数状態詳細表示 / 標準出力 / フローチャート全体表示.
 ''' </summary>
