@@ -21,60 +21,61 @@ Partial Friend Class Form1
 		End Select
 		
 		' Each row shows six consecutive entries starting at index chart_p - 1. A stored count of
-		' n draws image n - 1.
+		' n draws image n - 1. Each Graphics is released here: Mono crashes when the finalizer
+		' thread frees the Graphics of a window.
 		w = chart_p - 1
 		For i = 0 To 5
 			Picture1(i).BackgroundImage = Nothing
-			Picture1(i).CreateGraphics().DrawImage(Imagelist2(A_COUNT1(w) - 1), 0, 0)
+			Using g As Graphics = Picture1(i).CreateGraphics() : g.DrawImage(Imagelist2(A_COUNT1(w) - 1), 0, 0) : End Using
 			w = w + 1
 		Next i
 		w = chart_p - 1
 		For i = 0 To 5
 			Picture2(i).BackgroundImage = Nothing
-			Picture2(i).CreateGraphics().DrawImage(Imagelist2(A_COUNT2(w) - 1), 0, 0)
+			Using g As Graphics = Picture2(i).CreateGraphics() : g.DrawImage(Imagelist2(A_COUNT2(w) - 1), 0, 0) : End Using
 			w = w + 1
 		Next i
 		w = chart_p - 1
 		For i = 0 To 5
 			Picture3(i).BackgroundImage = Nothing
-			Picture3(i).CreateGraphics().DrawImage(Imagelist2(A_COUNT3(w) - 1), 0, 0)
+			Using g As Graphics = Picture3(i).CreateGraphics() : g.DrawImage(Imagelist2(A_COUNT3(w) - 1), 0, 0) : End Using
 			w = w + 1
 		Next i
 		w = chart_p - 1
 		For i = 0 To 5
 			Picture4(i).BackgroundImage = Nothing
-			Picture4(i).CreateGraphics().DrawImage(Imagelist2(L_COUNT1(w) - 1), 0, 0)
+			Using g As Graphics = Picture4(i).CreateGraphics() : g.DrawImage(Imagelist2(L_COUNT1(w) - 1), 0, 0) : End Using
 			w = w + 1
 		Next i
 		w = chart_p - 1
 		For i = 0 To 5
 			Picture6(i).BackgroundImage = Nothing
-			Picture6(i).CreateGraphics().DrawImage(Imagelist2(L_COUNT2(w) - 1), 0, 0)
+			Using g As Graphics = Picture6(i).CreateGraphics() : g.DrawImage(Imagelist2(L_COUNT2(w) - 1), 0, 0) : End Using
 			w = w + 1
 		Next i
 		w = chart_p - 1
 		For i = 0 To 5
 			Picture8(i).BackgroundImage = Nothing
-			Picture8(i).CreateGraphics().DrawImage(Imagelist2(L_COUNT3(w) - 1), 0, 0)
+			Using g As Graphics = Picture8(i).CreateGraphics() : g.DrawImage(Imagelist2(L_COUNT3(w) - 1), 0, 0) : End Using
 			w = w + 1
 		Next i
 		
 		w = chart_p - 1
 		For i = 0 To 5
 			Picture5(i).BackgroundImage = Nothing
-			Picture5(i).CreateGraphics().DrawImage(Imagelist2(R_COUNT1(w) - 1), 0, 0)
+			Using g As Graphics = Picture5(i).CreateGraphics() : g.DrawImage(Imagelist2(R_COUNT1(w) - 1), 0, 0) : End Using
 			w = w + 1
 		Next i
 		w = chart_p - 1
 		For i = 0 To 5
 			Picture7(i).BackgroundImage = Nothing
-			Picture7(i).CreateGraphics().DrawImage(Imagelist2(R_COUNT2(w) - 1), 0, 0)
+			Using g As Graphics = Picture7(i).CreateGraphics() : g.DrawImage(Imagelist2(R_COUNT2(w) - 1), 0, 0) : End Using
 			w = w + 1
 		Next i
 		w = chart_p - 1
 		For i = 0 To 5
 			Picture9(i).BackgroundImage = Nothing
-			Picture9(i).CreateGraphics().DrawImage(Imagelist2(R_COUNT3(w) - 1), 0, 0)
+			Using g As Graphics = Picture9(i).CreateGraphics() : g.DrawImage(Imagelist2(R_COUNT3(w) - 1), 0, 0) : End Using
 			w = w + 1
 		Next i
 	End Sub
