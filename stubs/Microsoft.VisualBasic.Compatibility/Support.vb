@@ -26,14 +26,16 @@ Namespace VB6
             End If
         End Sub
 
+        ' A new bitmap takes the screen's resolution; a Graphics of the screen itself is not used,
+        ' as Mono's X11 drawing of the root window corrupts memory now and then.
         Public Function TwipsToPixelsX(ByVal twips As Double) As Double
-            Using g As System.Drawing.Graphics = System.Drawing.Graphics.FromHwnd(IntPtr.Zero)
+            Using screen As New System.Drawing.Bitmap(1, 1), g As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(screen)
                 Return twips * g.DpiX / 1440
             End Using
         End Function
 
         Public Function TwipsToPixelsY(ByVal twips As Double) As Double
-            Using g As System.Drawing.Graphics = System.Drawing.Graphics.FromHwnd(IntPtr.Zero)
+            Using screen As New System.Drawing.Bitmap(1, 1), g As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(screen)
                 Return twips * g.DpiY / 1440
             End Using
         End Function
