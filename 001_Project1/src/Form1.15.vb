@@ -830,14 +830,14 @@ L0:     MessageBox.Show("ファイルの読み込みに失敗しました", "フ
         End If
 
         Dim Chart As New Bitmap(Cells(8).Right - Cells(0).Left, Math.Max(1, Rows.Count * RowHeight))
-        Dim g As Graphics = Graphics.FromImage(Chart)
-        g.Clear(Color.White)
-        For i = 0 To Rows.Count - 1
-            For j = 0 To 8
-                g.DrawImage(Imagelist2(Tables(j)(Rows(i)) - 1), Cells(j).Left - Cells(0).Left, i * RowHeight)
-            Next j
-        Next i
-        g.Dispose()
+        Using g As Graphics = Graphics.FromImage(Chart)
+            g.Clear(Color.White)
+            For i = 0 To Rows.Count - 1
+                For j = 0 To 8
+                    g.DrawImage(Imagelist2(Tables(j)(Rows(i)) - 1), Cells(j).Left - Cells(0).Left, i * RowHeight)
+                Next j
+            Next i
+        End Using
 
         Dim Frm As New Form
         Dim Pic As New PictureBox
