@@ -37,6 +37,8 @@ Public Class ToolBarTests
         ' An empty editor disables 実行 and ステップ実行; a run disables the file menu.
         Dim answers = ClickButton(frm, "コマ送り", New Dialogs())
         Assert.Empty(answers.Captions)
+        ' 実行 / 中断 starts no run here either; only a running program takes its 中断 half.
+        Assert.Empty(ClickButton(frm, "実行 / 中断", New Dialogs()).Captions)
         Assert.True(frm.Text1.Visible)
 
         frm.Text1.Text = "int a;" & vbCrLf
@@ -51,6 +53,28 @@ Public Class ToolBarTests
         ClickButton(frm, "実行 / 中断", New Dialogs())
         ticker.Dispose()
         Assert.Equal("int a;" & vbCrLf, frm.Text1.Text)
+        Finish(frm)
+    End Sub
+
+    <Fact>
+    Public Sub RunButtonInterruptsARunningProgram()
+        Dim frm = NewMainForm()
+        ' 実行 is disabled during a run, but its button still reaches run_Click's 中断 half.
+        SetField(frm, "Speed", 1.0)
+        Dim ticker As New Timer With {.Interval = 1}
+        AddHandler ticker.Tick, Sub()
+                                    If Not Module1.RunFlug Then Return
+                                    ticker.Stop()
+                                    Assert.False(frm.MnuRun_Run.Enabled)
+                                    ClickButton(frm, "実行 / 中断", New Dialogs())
+                                End Sub
+        ticker.Start()
+        RunProgram(frm, "int a;", "int b;", "int c;")
+        ticker.Dispose()
+
+        Assert.True(IsDeclared("a"))
+        Assert.False(IsDeclared("b"))
+        Assert.True(frm.Text1.Visible)
         Finish(frm)
     End Sub
 End Class

@@ -888,7 +888,8 @@ L0:     MessageBox.Show("ファイルの読み込みに失敗しました", "フ
     End Sub
 
     Private Sub ToolBar1_ButtonClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ToolBarButtonClickEventArgs) Handles ToolBar1.ButtonClick
-        ' Each button does what the menu item of its tooltip does, while that item can be chosen.
+        ' Each button does what the menu item of its tooltip does, while that item can be chosen;
+        ' while a program runs, 実行 / 中断 goes to run_Click, which interrupts it.
         Dim Item As MenuItem
         Select Case e.Button.ToolTipText
             Case "新規作成" : Item = Mnu_File_New
@@ -896,7 +897,7 @@ L0:     MessageBox.Show("ファイルの読み込みに失敗しました", "フ
             Case "上書き保存" : Item = Mnu_File_OverSave
             Case "元に戻す" : Item = Mnu_Edit_Undo
             Case "やり直し" : Item = Mnu_Edit_Redo
-            Case "実行 / 中断" : Item = MnuRun_Run
+            Case "実行 / 中断" : Item = MnuRun_Run : If RunFlug Then Call run_Click(sender, e) : Exit Sub
             Case "停止" : Item = MnuRun_Stop
             Case "コマ送り" : Item = MnuRun_KomaRun
             Case "切り取り" : Item = Mnu_Edit_Cut
