@@ -38,6 +38,24 @@ Public Class FunctionViewerTests
                             viewer.List1.SelectedIndex = 1
                             Assert.StartsWith("int scanf(const char *format, ...);" & vbCrLf, viewer.TextTxt.Text)
                             Assert.DoesNotContain("|", viewer.TextTxt.Text)
+
+                            ' A file out of order, with a name that has no "=", read into both lists.
+                            Dim data = Path.GetTempFileName()
+                            File.WriteAllLines(data, {"scanf=S", "puts", "printf=P"})
+                            FunctionViewer.Module1.INI_FILE_NAME = data
+                            FunctionViewer.Module1.INI_FILE_NAME2 = data
+                            viewer.List1.Items.Clear()
+                            viewer.List2.Items.Clear()
+                            viewer.File_Load()
+                            File.Delete(data)
+                            Assert.Equal({"printf", "puts", "scanf"}, viewer.List1.Items.Cast(Of String)())
+                            viewer.List1.SelectedItem = "printf"
+                            Assert.Equal("P", viewer.TextTxt.Text)
+                            viewer.List1.SelectedItem = "puts"
+                            Assert.Equal("", viewer.TextTxt.Text)
+                            viewer.FuncOpt_1.Checked = True
+                            viewer.List2.SelectedItem = "scanf"
+                            Assert.Equal("S", viewer.TextTxt.Text)
                         End Sub)
     End Sub
 

@@ -81,7 +81,8 @@ Friend Class Form1
 				' Limit 2 splits only at the first "=", so a description may itself contain "=".
 				buffStr = Split(lineStr, "=", 2)
 				DataTable(0, Index).Label = buffStr(0)
-				DataTable(0, Index).Data = buffStr(1)
+				' A line without "=" is a name with no description.
+				If UBound(buffStr) > 0 Then DataTable(0, Index).Data = buffStr(1)
 				Call Compatibility.VB6.Support.SetItemString(List1, Index, buffStr(0))
 			Next Index
 			FileClose(fileNum)
@@ -95,13 +96,29 @@ Friend Class Form1
 				If lineStr = "" Then Exit For
 				buffStr = Split(lineStr, "=", 2)
 				DataTable(1, Index).Label = buffStr(0)
-				DataTable(1, Index).Data = buffStr(1)
+				' A line without "=" is a name with no description.
+				If UBound(buffStr) > 0 Then DataTable(1, Index).Data = buffStr(1)
 				Call Compatibility.VB6.Support.SetItemString(List2, Index, buffStr(0))
 			Next Index
 			FileClose(fileNum)
 		End If
 	End Sub
 	
+	
+	''' <summary>
+	''' The description of the entry named strLabel in DataTable row fieldIndex. The lists are
+	''' sorted, so a list position need not be the entry's line in the file.
+	''' </summary>
+	Private Function DataOf(ByVal fieldIndex As Integer, ByVal strLabel As String) As String
+		Dim lineCount As Integer
+		DataOf = ""
+		For lineCount = 0 To MAX_DATA_COUNT
+			If DataTable(fieldIndex, lineCount).Label = strLabel Then
+				DataOf = DataTable(fieldIndex, lineCount).Data
+				Exit For
+			End If
+		Next lineCount
+	End Function
 	
 	Private Sub Form1_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
 		TextTxt.ReadOnly = True
@@ -111,7 +128,7 @@ Friend Class Form1
 		
 		' Descriptions mark line breaks with "|". The index test skips the -1 raised when
 		' List_Show clears the selection.
-		If List1.Visible AndAlso List1.SelectedIndex >= 0 Then TextTxt.Text = Replace(DataTable(0, List1.SelectedIndex).Data, "|", vbCrLf)
+		If List1.Visible AndAlso List1.SelectedIndex >= 0 Then TextTxt.Text = Replace(DataOf(0, Compatibility.VB6.Support.GetItemString(List1, List1.SelectedIndex)), "|", vbCrLf)
 		
 	End Sub
 	
@@ -158,6 +175,6 @@ Text1_Change_Exit:
 	End Sub
 	
 	Private Sub List2_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles List2.SelectedIndexChanged
-		If List2.Visible AndAlso List2.SelectedIndex >= 0 Then TextTxt.Text = Replace(DataTable(1, List2.SelectedIndex).Data, "|", vbCrLf)
+		If List2.Visible AndAlso List2.SelectedIndex >= 0 Then TextTxt.Text = Replace(DataOf(1, Compatibility.VB6.Support.GetItemString(List2, List2.SelectedIndex)), "|", vbCrLf)
 	End Sub
 End Class
