@@ -6,11 +6,13 @@ Public Class RunTests
     <Fact>
     Public Sub VariablesArraysAndAssignmentsFillTheTablesAndTheVariableGrid()
         Dim frm = NewMainForm()
-        RunProgram(frm, "int a;", "int b[3];", "int m[2][3];", "a=2;", "b[1]=a*3;", "m[1][2]=b[1]+1;")
+        RunProgram(frm, "int a;", "int b[3];", "int m[2][3];", "a=2;", "b[1]=a*3;", "m[1][2]=b[1]+1;", "b[2]=b[1]+b[a-1];")
 
         Assert.Equal(2, IntValue("a"))
         Assert.Equal(6, IntValue("b[1]"))
         Assert.Equal(7, IntValue("m[1][2]"))
+        ' A constant index before a computed one.
+        Assert.Equal(12, IntValue("b[2]"))
         Assert.Equal({"a", "b[3]", "m[2][3]"}, frm.HensuViewFrm.ComboBox1.Items.Cast(Of String)())
         Assert.Empty(Warnings(frm))
         Assert.True(frm.Text1.Visible)
@@ -52,6 +54,11 @@ Public Class RunTests
         Assert.Equal(3, grid.Col)
         Assert.Equal("4", grid.Text)
         Assert.Equal(Color.Gold, grid.CellBackColor)
+
+        ' m[1] is found, but the first window named m has no tab [1]: nothing is written.
+        RunProgram(frm, "int m[2][2];", "int m[4];", "m[1]=5;")
+        Assert.Equal({"代入先の配列は存在しません"}, Warnings(frm))
+        Assert.DoesNotContain(MemoryRows(frm), Function(row) row.EndsWith(" 5"))
         Finish(frm)
     End Sub
 
@@ -72,9 +79,11 @@ Public Class RunTests
     <Fact>
     Public Sub ExpressionsKeepPrecedenceAndBrackets()
         Dim frm = NewMainForm()
-        RunProgram(frm, "int a;", "int b;", "a=7-2;", "b=(a+1)*2-3/3;", "a++;", "b--;")
+        RunProgram(frm, "int a;", "int b;", "int point;", "a=7-2;", "b=(a+1)*2-3/3;", "a++;", "b--;", "point = a + b;")
         Assert.Equal(6, IntValue("a"))
         Assert.Equal(10, IntValue("b"))
+        ' A name holding "int" is no declaration.
+        Assert.Equal(16, IntValue("point"))
         Finish(frm)
     End Sub
 
@@ -112,11 +121,11 @@ Public Class RunTests
     <Fact>
     Public Sub PointersDefinesAndTheOtherTypes()
         Dim frm = NewMainForm()
-        RunProgram(frm, "#include <stdio.h>", "#define N 7", "int x;", "int *p;", "float f;", "double d;", "char c;",
+        RunProgram(frm, "#include <stdio.h>", "int x;", "#define N 7", "int *p;", "float f;", "double d;", "char c;",
                    "p=&x;", "*p=3;", "f=1.5;", "d=2.25;", "c='q';", "printf(""%d %f %f %c\n"",x,f,d,c);")
 
         Assert.Equal("3 1.5 2.25 q" & vbCrLf, Output(frm))
-        Assert.Equal({"0 const N 4 7", "4 int x 4 3", "8 pointer p 4 4(番地)", "12 float f 4 1.5", "16 double d 8 2.25", "24 char c 1 q"}, MemoryRows(frm))
+        Assert.Equal({"0 int x 4 3", "4 const N 4 7", "8 pointer p 4 0(番地)", "12 float f 4 1.5", "16 double d 8 2.25", "24 char c 1 q"}, MemoryRows(frm))
         Assert.Empty(Warnings(frm))
         Finish(frm)
     End Sub
@@ -125,9 +134,10 @@ Public Class RunTests
     Public Sub ScanfReadsEachValueFromAnInputBox()
         Dim frm = NewMainForm()
         Dim answers = RunProgram(frm, New Dialogs("21", "0.5", "z"), "#include <stdio.h>", "int a;", "float f;", "char c;",
-                                 "scanf(""%d %f"",&a,&f);", "scanf(""%c"",&c);", "a=a*2;", "printf(""%d %f %c\n"",a,f,c);")
+                                 "scanf(""%d,%f"",&a,&f);", "scanf(""%c"",&c);", "a=a*2;", "printf(""%d %f %c\n"",a,f,c);")
         Assert.Equal({"Scanf", "Scanf", "Scanf"}, answers.Captions)
         Assert.Equal("42 0.5 z" & vbCrLf, Output(frm))
+        Assert.Empty(Warnings(frm))
         Finish(frm)
     End Sub
 
@@ -143,8 +153,9 @@ Public Class RunTests
     <Fact>
     Public Sub PrototypesRecordTheUserFunctionAndItsParameters()
         Dim frm = NewMainForm()
-        RunProgram(frm, "int add(int x,float y);", "int r;", "add(1,2);")
-        Assert.Equal(1, Module1.UserFunctionCnt)
+        RunProgram(frm, "int add(int x,float y);", "int g();", "int r;", "add(1,2);")
+        Assert.Equal(2, Module1.UserFunctionCnt)
+        Assert.Empty(Warnings(frm))
         Assert.Equal("add", Module1.UserFunction(0).Name)
         Assert.Equal({0, 1}, Module1.UserFunction(0).HikisuType.Take(2))
         Assert.Equal({"x", "y"}, Module1.UserFunction(0).HikisuName.Take(2))
@@ -155,17 +166,20 @@ Public Class RunTests
     <Fact>
     Public Sub MistakesAreWarnedAndLoggedAndTheRunGoesOn()
         Dim frm = NewMainForm()
-        Dim answers = RunProgram(frm, "int a", "a=b;", "q=1;", "printf(""x"");", "int z;", "z=5/0;", "float f;", "f=a;", "int a;", "a=9;")
+        Dim answers = RunProgram(frm, "#include ""stdio.h", "int a", "a=b;", "q=1;", "printf(""x"");", "int z;", "z=5/0;", "float f;", "f=a;", "int a;", "a=9;", "printf(""%d"",a)")
 
-        Assert.Equal({"セミコロン「;」を末尾につけてください",
+        Assert.Equal({"'<' または '>' がありません" & vbCrLf & "また、自前のヘッダファイルを使用する場合はダブルコーテーションで囲みます",
+                      "セミコロン「;」を末尾につけてください",
                       "代入元 b; が見つかりません",
                       "代入先 q が見つかりません",
                       "この関数を使用するには「stdio.h」をincludeする必要があります",
                       "オーバーフローするので、0で除算することはできません",
                       "代入先 f と代入元 a の型が異なります",
-                      "既に同名の定数が宣言されています"}, Warnings(frm))
-        Assert.Equal(7, answers.Captions.Where(Function(c) c = "注意").Count())
-        Assert.Equal("x", Output(frm))
+                      "既に同名の定数が宣言されています",
+                      "この関数を使用するには「stdio.h」をincludeする必要があります",
+                      "セミコロン「;」を末尾につけてください"}, Warnings(frm))
+        Assert.Equal(10, answers.Captions.Where(Function(c) c = "注意").Count())
+        Assert.Equal("x9", Output(frm))
         ' Division by zero keeps the left operand.
         Assert.Equal(5, IntValue("z"))
         Assert.Equal(9, IntValue("a"))

@@ -39,7 +39,7 @@ Partial Friend Class Form1
 		ElseIf InStr(factor, "&") = 0 Then 
 			Call ErrorMessage("scanfの場合は、変数の前に「&」をつけてください")
 		ElseIf InStr(factor, ",") Then 
-			For factor2 = 1 To Len(factor) Step 1
+			For factor2 = InStrRev(factor, """") + 1 To Len(factor) Step 1
 				If (Mid(factor, factor2, 1) = ",") And (Mid(factor, factor2 + 1, 1) <> "&") Then
 					Call ErrorMessage("変数の前に「&」をつけてください")
 					Exit For
@@ -237,7 +237,7 @@ Partial Friend Class Form1
 					d = d - 1
 					a = VB.Right(a, d)
 				End If 
-			Loop 
+			Loop While d > 0
 			
 			Pointer = Mid(strText, 1, InStrRev(strText, """") - 1)
 		Else 

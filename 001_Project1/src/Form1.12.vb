@@ -252,6 +252,11 @@ Partial Friend Class Form1
                             Else
                                 If v = .TabCount - 1 Then
                                     Call ErrorMessage("代入先の配列は存在しません")
+                                    ' Nothing is written; the window goes back to its column.
+                                    Label10.Visible = False
+                                    Picture13.BackgroundImage = Nothing
+                                    HensuFrm(i).SetBounds(CInt(Me.Left + VB6.TwipsToPixelsX(6150 + 1400 * i)), CInt(Me.Top + VB6.TwipsToPixelsY(700)), 0, 0, Windows.Forms.BoundsSpecified.X Or Windows.Forms.BoundsSpecified.Y)
+                                    Exit Sub
                                 End If
                             End If
                         Next
@@ -412,7 +417,7 @@ Partial Friend Class Form1
             'include"myheader.h"の構成の場合
             INT_B = InStr(strHeadFile, """")
             INT_A = InStrRev(strHeadFile, """")
-            If INT_B = 0 Or INT_A = 0 Then
+            If INT_B = 0 Or INT_A = INT_B Then
                 Call ErrorMessage("'<' または '>' がありません" & vbCrLf & "また、自前のヘッダファイルを使用する場合はダブルコーテーションで囲みます")
                 Exit Sub
             End If

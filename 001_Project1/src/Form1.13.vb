@@ -21,7 +21,9 @@ Partial Friend Class Form1
 		
 		glen = Len(a)
         I = InStr(1, a, "[")
-        While I <> 0 And (Asc((Mid(a, I + 1, 1))) < &H30 Or Asc((Mid(a, I + 1, 1))) > &H39)
+        ' Runs while any "[" is followed by a non-digit, also when a constant index such as "[0]"
+        ' comes first.
+        While I <> 0 And a Like "*[[][!0-9]*"
 			' The last "[" has no "[" after it, so its index holds no brackets and is evaluated
 			' first.
 			Do While InStr(I + 1, a, "[") > 0 And InStr(I + 1, a, "[") < glen
@@ -303,15 +305,15 @@ EndSub:
             Loop
 
 
-            ' The keyword is assumed to start the line: its letters are cut from the front and one
-            ' space put back. Example: "int  x=1;" becomes "int x=1;".
-            If Flag = 1 Then
+            ' Where the keyword starts the line, its letters are cut from the front and one space
+            ' put back. Example: "int  x=1;" becomes "int x=1;", while "point = 1;" stays "point=1;".
+            If Flag = 1 And Strings.Left(a, 3) = "int" Then
                 a = "int " & Strings.Right(a, slen - 3)
-            ElseIf Flag = 2 Then
+            ElseIf Flag = 2 And Strings.Left(a, 5) = "float" Then
                 a = "float " & Strings.Right(a, slen - 5)
-            ElseIf Flag = 3 Then
+            ElseIf Flag = 3 And Strings.Left(a, 6) = "double" Then
                 a = "double " & Strings.Right(a, slen - 6)
-            ElseIf Flag = 4 Then
+            ElseIf Flag = 4 And Strings.Left(a, 4) = "char" Then
                 a = "char " & Strings.Right(a, slen - 4)
             End If
 

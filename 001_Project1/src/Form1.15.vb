@@ -295,7 +295,7 @@ Partial Friend Class Form1
                 For a = c To Len(Moji)
                     i = Mid(Moji, a, 1)
                     Select Case i
-                        Case vbLf, vbCr, " ", "(", ")", ",", "<", ""
+                        Case vbLf, vbCr, " ", "(", ")", ",", "<", ">", ""
                             a = a - 1
                             Exit For
                     End Select
@@ -433,7 +433,7 @@ L0:     MessageBox.Show("ファイルの読み込みに失敗しました", "フ
         Dim Y As Integer = e.MarginBounds.Top
 
         '印刷する領域に入りきるだけ印刷
-        Do While e.MarginBounds.Height > Y + printFont.Height AndAlso startIndex < printString.Length
+        Do While e.MarginBounds.Bottom > Y + printFont.Height AndAlso startIndex < printString.Length
             Dim stringForPage As String = ""
             Do
                 ' A line break is consumed and ends the line without being printed.

@@ -43,16 +43,18 @@ Partial Friend Class Form1
 				.Text = Name
 				.Text = .Text & " (定数)"
 				.HensuName = Name
+				' Substitution reads the window's address from Label3 to fill the memory map.
+				.Label3.Text = CStr(PointerCnt) & "番地"
 				.Location = New System.Drawing.Point(Left + VB6.TwipsToPixelsX(7830), Top + VB6.TwipsToPixelsY(7000))
 			End With
 			sleeps(1000)
-			HensuFrm(0).TabControl1.SelectedIndex = 0
+			HensuFrm(h_count - 1).TabControl1.SelectedIndex = 0
 			sleeps(500 * 3)
 			
 			' The address is recorded before PointerCnt advances, so the constant takes the old
 			' value; each constant occupies 4 bytes.
 			D_NAME(0, 4, V_COUNT(0, 4)) = Name
-			P_TABLE(0, 0, V_COUNT(0, 0)) = PointerCnt
+			P_TABLE(0, 4, V_COUNT(0, 4)) = PointerCnt
 			MemoryViewFrm.DefineValue(PointerCnt, "const", Name, 4)
 			
 			PointerCnt = PointerCnt + 4
@@ -143,7 +145,8 @@ Partial Friend Class Form1
 			UserFunction(FuncCnt).Type = data_type
 			Recent_TextOut("型が" & data_type & "で" & UserFunction(FuncCnt).Name & "という関数が宣言されました。", 0)
 			a = Mid(a, op1 + 1, op2 - 1 - op1)
-			X = Split(a, ",")
+			' An empty list, as in "f()", has no parameters to read.
+			If a = "" Then X = New String() {} Else X = Split(a, ",")
 			For i As Integer = 0 To UBound(X)
 				' Each parameter must be "type name" split on one space; an unknown type leaves
 				' its slot unset.

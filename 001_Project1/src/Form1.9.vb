@@ -97,6 +97,9 @@ Partial Friend Class Form1
 						'配列変数名がない時
 						If varname.Length = 0 Then
 							ErrorMessage("配列には変数名をつけてください")
+							' Nothing is registered, and the window counted above is given back.
+							h_count = h_count - 1
+							Exit While
 						End If
 						
 						Select Case data_type
@@ -265,7 +268,7 @@ Partial Friend Class Form1
 						End With
 						sleeps(1000)
 						
-						HensuFrm(0).TabControl1.SelectedIndex = 0
+						HensuFrm(h_count - 1).TabControl1.SelectedIndex = 0
 						
 						sleeps(1500)
 						'以下は通常の変数
@@ -359,7 +362,7 @@ Partial Friend Class Form1
 								Case 1
 									.Text = .Text & " (小数)"
 								Case 2
-									.Text = .Text & " (小数)"
+									.Text = .Text & " (小数大)"
 								Case 3
 									.Text = .Text & " (文字)"
 								Case 5

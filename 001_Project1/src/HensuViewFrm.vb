@@ -94,7 +94,7 @@ Public Class HensuViewFrm
                                 Case 1 : Hensu(HensuCnt).Value(k - j) = CStr(F_VALUE(0, k))
                                 Case 2 : Hensu(HensuCnt).Value(k - j) = CStr(D_VALUE(0, k))
                                 Case 3 : Hensu(HensuCnt).Value(k - j) = Chr(CVALUE(0, k))
-                                Case 4 : Hensu(HensuCnt).Value(k - j) = Chr(T_VALUE(0, k))
+                                Case 4 : Hensu(HensuCnt).Value(k - j) = T_VALUE(0, k)
                                 Case 5 : Hensu(HensuCnt).Value(k - j) = CStr(P_VALUE(0, k)) & "(番地)"
                             End Select
                             Hensu(HensuCnt).Count += 1
