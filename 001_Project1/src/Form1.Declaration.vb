@@ -348,9 +348,9 @@ Partial Friend Class Form1
 							Picture13.BackgroundImage = Imagelist32(p)
 							sleeps(200)
 						Next
-						' Scalars store UNDO_MAX_COUNT in hairetsu_count instead of an element
+						' Scalars store 1000 in hairetsu_count instead of an element
 						' count.
-						hairetsu_count = UNDO_MAX_COUNT
+						hairetsu_count = 1000
 						With HensuFrm(h_count - 1)
 							.Show()
 							.Text = varname
@@ -382,7 +382,7 @@ Partial Friend Class Form1
 					' Windows line up in declaration order, 1400 twips apart starting at 6150. The
 					' third one sits at 6150 + 1400 * 2 = 8950 twips.
 					HensuFrm(h_count - 1).Location = New System.Drawing.Point(CInt(Me.Left + VB6.TwipsToPixelsX(6150 + 1400 * (h_count - 1))), CInt(Me.Top + VB6.TwipsToPixelsY(700)))
-					sleeps(UNDO_MAX_COUNT)
+					sleeps(1000)
 				End If
 			Else
 				ErrorMessage("既に同名の定数が宣言されています")

@@ -144,7 +144,7 @@ Partial Friend Class Form1
     ''' <summary>
     ''' The upper bound of 1000 gives 1001 undo slots, indexes 0 to 1000.
     ''' </summary>
-    Public UndoBoard(1000) As UndoRecent
+    Public UndoBoard(UNDO_MAX_COUNT) As UndoRecent
 
     '99/08/27 NEXT(for文抜け用)
     Friend IF_BOX(29) As Short           'スッコンもとっとくかー5/15追加

@@ -79,7 +79,7 @@ Partial Friend Class Form1
             ' else lines do not advance the flowchart.
             If Strings.Left(A, 5) <> "else{" Then chart(1)
 
-            sleeps(UNDO_MAX_COUNT)
+            sleeps(1000)
 
             If Strings.Left(A, 6) = "while(" Then
 				
@@ -181,7 +181,7 @@ Partial Friend Class Form1
 
                         chart2(0)
 
-                        sleeps(UNDO_MAX_COUNT)
+                        sleeps(1000)
 
                         CHART_CNT = 0
                         CNT1 = 0
@@ -291,7 +291,7 @@ Partial Friend Class Form1
                             CHART_CNT = CHART_CNT - CNT1
                         End If
 
-                        sleeps(UNDO_MAX_COUNT)
+                        sleeps(1000)
 
                         ' Each rewind step plays Imagelist32 frames &H55 to &H58 at 100 ms each,
                         ' returns to the first frame, and moves the chart back one cell.
@@ -307,7 +307,7 @@ Partial Friend Class Form1
                         Next I
 
                         chart2(1)
-                        sleeps(UNDO_MAX_COUNT)
+                        sleeps(1000)
 
                         ' ListCnt is now on the while header, so "while(" (6 chars) is cut off and
                         ' the condition is tested again.
@@ -328,7 +328,7 @@ Partial Friend Class Form1
 
                         chart2(0)
 
-                        sleeps(UNDO_MAX_COUNT)
+                        sleeps(1000)
 
                         CHART_CNT = 0
                         CNT1 = 0
@@ -425,7 +425,7 @@ Partial Friend Class Form1
                             CHART_CNT = CHART_CNT - CNT1
                         End If
 
-                        sleeps(UNDO_MAX_COUNT)
+                        sleeps(1000)
 
                         For I = 0 To CHART_CNT - 1
                             For J = &H5D To &H60
@@ -442,7 +442,7 @@ Partial Friend Class Form1
                         ' chart(1) below moves it forward again before F_LOOP.
                         chart(-1)
                         chart2(1)
-                        sleeps(UNDO_MAX_COUNT)
+                        sleeps(1000)
 
                         A = Clean(List1.Items.Item(ListCnt))
                         LIST_CNT1 = Len(A)

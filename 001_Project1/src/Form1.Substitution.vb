@@ -201,7 +201,7 @@ Partial Friend Class Form1
                 Frame6.Visible = False
                 Label3.Text = "代入表示 (数値)"
             End If
-            Call sleeps(UNDO_MAX_COUNT)
+            Call sleeps(1000)
             Label7.Text = "変数" & cmpHensu & "に、数値 " & buf & " を代入" 'レーベルに適用
 
             Call Recent_TextOut(Label7.Text, 0)
@@ -393,7 +393,7 @@ Partial Friend Class Form1
             .AxMSFlexGrid1.CellBackColor = System.Drawing.Color.Gold
 
         End With
-        Call sleeps(UNDO_MAX_COUNT)
+        Call sleeps(1000)
         ' Only the step part of a for statement (intCounter 2) goes on to chart(1).
         If intCounter = 2 Then
             Call chart(1)
