@@ -119,7 +119,7 @@ Partial Friend Class Form1
 							
 							' Elements are stored row-major: flat index = column + row * columns.
 							' For m[2][4], element m[1][2] lands at 2 + 1 * 4 = 6.
-							ReDim pointer((CInt(hairetsu_size2) * CInt(hairetsu_size) - 1))
+							ReDim pointer(CInt(hairetsu_size2) * CInt(hairetsu_size) - 1)
 							For k = 0 To CInt(hairetsu_size2) - 1
 								For m = 0 To CInt(hairetsu_size) - 1
 									b = varname & "[" & CStr(k) & "][" & CStr(m) & "]"

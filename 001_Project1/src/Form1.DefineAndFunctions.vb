@@ -25,7 +25,7 @@ Partial Friend Class Form1
 				Exit Sub
 			End If
 			h_count = h_count + 1
-			Form_Reload((h_count - 1))
+			Form_Reload(h_count - 1)
 			For p = 61 To 75
 				Picture13.BackgroundImage = Imagelist32(p)
 				sleeps(200)
@@ -100,7 +100,6 @@ Partial Friend Class Form1
 		
 		Try 
 			
-			Dim tmp As Integer = FuncCnt
 			Recent_TextOut("ユーザ定義関数の実行", 1)
 			
 			
@@ -112,7 +111,7 @@ Partial Friend Class Form1
 			End If
 			op1 = InStr(a, "(")
 			op2 = InStr(a, ")")
-			Recent_TextOut(UserFunction(tmp).Name & "を実行します", 0)
+			Recent_TextOut(UserFunction(FuncCnt).Name & "を実行します", 0)
 			
 			' Keeps the text between the first "(" and ")"; e.g. "f(1,2);" gives op1 2, op2 6,
 			' Mid(a, 3, 3) = "1,2".

@@ -68,9 +68,6 @@ Partial Friend Class Form1
 			Do While Strings.Left(a, 1) <> "+" And Strings.Left(a, 1) <> "-" And Strings.Left(a, 1) <> "*" And Strings.Left(a, 1) <> "/" And Strings.Left(a, 1) <> "(" And Strings.Left(a, 1) <> ")" And Strings.Left(a, 1) <> ";" And slen > 0
 				tp(tcnt) = tp(tcnt) & Strings.Left(a, 1)
 				
-                temp_flug = InStr(1, "0123456789", Strings.Left(tp(tcnt), 1))
-
-
                 ' A digit followed by a lowercase letter ends with an empty result; this and every
                 ' other early exit skip resetting State.
                 If InStr(1, "0123456789", Strings.Left(tp(tcnt), 1)) <> 0 And InStr(1, "abcdefghijklmnopqrstuvwxyz", Strings.Left(a, 1)) <> 0 Then
@@ -93,7 +90,7 @@ Partial Friend Class Form1
 		
 		For I = 0 To tcnt - 1
             If tp(I) <> "" Then
-                If (Asc((Strings.Left(tp(I), 1))) < &H30 Or Asc((Strings.Left(tp(I), 1))) > &H39) And search(tp(I)) = 1 Then
+                If (Asc(Strings.Left(tp(I), 1)) < Asc("0") Or Asc(Strings.Left(tp(I), 1)) > Asc("9")) And search(tp(I)) = 1 Then
 
                     Select Case Address(0)
 
@@ -111,7 +108,7 @@ Partial Friend Class Form1
                             tp(I) = P_VALUE(0, Address(1))
                     End Select
 
-                ElseIf Asc((Strings.Left(tp(I), 1))) < &H30 Or Asc((Strings.Left(tp(I), 1))) > &H39 Then
+                ElseIf Asc(Strings.Left(tp(I), 1)) < Asc("0") Or Asc(Strings.Left(tp(I), 1)) > Asc("9") Then
 
                     ' A token starting with a non-digit that is not a declared name also gives an
                     ' empty result.

@@ -293,14 +293,14 @@ Partial Friend Class Form1
 
                         sleeps(1000)
 
-                        ' Each rewind step plays Imagelist32 frames &H55 to &H58 at 100 ms each,
+                        ' Each rewind step plays Imagelist32 frames 85 to 88 at 100 ms each,
                         ' returns to the first frame, and moves the chart back one cell.
                         For I = 0 To CHART_CNT - 1
-                            For J = &H55 To &H58
-                                Picture13.BackgroundImage = (Imagelist32(J))
+                            For J = 85 To 88
+                                Picture13.BackgroundImage = Imagelist32(J)
                                 sleeps(100)
                             Next J
-                            Picture13.BackgroundImage = (Imagelist32(&H55))
+                            Picture13.BackgroundImage = Imagelist32(85)
                             chart(-1)
 
 
@@ -428,11 +428,11 @@ Partial Friend Class Form1
                         sleeps(1000)
 
                         For I = 0 To CHART_CNT - 1
-                            For J = &H5D To &H60
-                                Picture13.BackgroundImage = (Imagelist32(J))
+                            For J = 93 To 96
+                                Picture13.BackgroundImage = Imagelist32(J)
                                 sleeps(100)
                             Next J
-                            Picture13.BackgroundImage = (Imagelist32(&H5D))
+                            Picture13.BackgroundImage = Imagelist32(93)
                             chart(-1)
 
 
@@ -628,7 +628,7 @@ Partial Friend Class Form1
                     Case 3
                         CVALUE(0, J) = 0
                     Case 4
-                        T_VALUE(0, J) = CStr(0)
+                        T_VALUE(0, J) = "0"
                     Case 5
                         P_VALUE(0, J) = 0
                 End Select
