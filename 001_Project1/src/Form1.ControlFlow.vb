@@ -14,7 +14,7 @@ Partial Friend Class Form1
 	Private Sub F_LOOP(ByVal a As String, Optional ByVal intStart As Integer = 0)
 
 		Dim i As Integer
-		Dim j, k, l, m, n, cnt_A, cnt_B, cnt_C, cnt_D, cnt_E, cnt_F, cnt_G As Integer
+		Dim j, k, l, n, cnt_A, cnt_B, cnt_C, cnt_D, cnt_E, cnt_F, cnt_G As Integer
 		Dim DD As Integer
 
 		Frame2.Visible = True
@@ -265,7 +265,7 @@ Partial Friend Class Form1
 	Private Sub W_LOOP(ByVal a As String)
 
 		Dim i As Integer
-		Dim j, k, l, m, n, cnt_A, cnt_B, cnt_C, cnt_D, cnt_E, cnt_F, cnt_G As Integer
+		Dim k, l, n, cnt_A, cnt_B, cnt_C, cnt_D, cnt_E, cnt_F, cnt_G As Integer
 		Dim DD As Integer
 		Dim AA As String
 
@@ -479,7 +479,7 @@ Partial Friend Class Form1
 	' if条件の判定を行う
 	'===============================================================
 	Private Sub IF_DIV(ByVal a As String)
-		Dim i, j, k, l, m, n, k2 As Integer
+		Dim l, n As Integer
 		Dim AA As String
 
 		Call Recent_TextOut("if条件判定", 1)
@@ -624,8 +624,6 @@ Partial Friend Class Form1
 	'===============================================================
 	Private Sub ELSE_DIV(ByVal a As String)
 		Dim i As Integer
-
-		Dim j As Integer
 
 		' IF_FLAG = 0 means every earlier condition was false, so the else body runs and is pushed
 		' as code 2.

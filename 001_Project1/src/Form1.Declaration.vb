@@ -7,13 +7,12 @@ Partial Friend Class Form1
 	
 	'変数宣言
 	Private Sub D_DEFINE(ByVal HensuKind As Integer, ByVal data_type As Integer, ByVal a As String)
-		Dim i, k, m, q As Integer
-		Dim b, t, c As String
+		Dim k, m, q As Integer
+		Dim b, c As String
 		Dim varname As String
 		Dim namae As Integer
 		Dim hairetsu_size As String
 		Dim hairetsu_size2 As String
-		Dim pointer01 As Integer
 		
 		Recent_TextOut("変数宣言", 1)
 		

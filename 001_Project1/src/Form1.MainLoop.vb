@@ -24,7 +24,6 @@ Partial Friend Class Form1
 		Dim I As Integer
 		Dim J As Integer
 		Dim LIST_CNT1 As Integer
-		Dim LIST_CNT2 As Integer
 		Dim BLOCK_LR As Integer
 		Dim BLOCK_LC As Integer
 		Dim BLOCK_LE As Integer

@@ -511,7 +511,6 @@ L0:     MessageBox.Show("ファイルの読み込みに失敗しました", "フ
     Private Function CntStr(ByVal strText As String, _
                ByVal strSearchText As String) As Long
         Dim intlen As Integer
-        Dim i As Integer
         Dim p As Integer
         Dim r As Integer
 
