@@ -10,7 +10,7 @@ Partial Friend Class Form1
 		Dim k, m, q As Integer
 		Dim b, c As String
 		Dim varname As String
-		Dim namae As Integer
+		Dim hensuAddress As Integer
 		Dim hairetsu_size As String
 		Dim hairetsu_size2 As String
 		
@@ -274,7 +274,7 @@ Partial Friend Class Form1
 					Else
 						' Keeps the start address for Label3, because PointerCnt has moved on by
 						' the time the window is filled.
-						namae = PointerCnt
+						hensuAddress = PointerCnt
 						'領域確保
 						Select Case data_type
 							Case 0
@@ -353,7 +353,7 @@ Partial Friend Class Form1
 						With HensuFrm(h_count - 1)
 							.Show()
 							.Text = varname
-							.Label3.Text = CStr(namae) & "番地"
+							.Label3.Text = CStr(hensuAddress) & "番地"
 							.Label3.Visible = True
 							Select Case data_type
 								Case 0

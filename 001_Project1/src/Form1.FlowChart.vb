@@ -19,7 +19,7 @@ Partial Friend Class Form1
         Dim pos As Integer
         Dim column As Integer
         Dim inIf As Integer
-        Dim num As Integer
+        Dim outerDepth As Integer
         Dim rowIdx As Integer
         Dim markPos As Integer
         Dim idx As Integer
@@ -45,8 +45,6 @@ Partial Friend Class Form1
             ' the =, ++ and -- tests, so "int a=1;" stays 11 and a for( header is never an
             ' assignment. A line ending in } is a block end only when nothing earlier matched.
             lineText = Clean(lineText)
-            'get string length = num
-            num = Len(lineText)
             'Find While(
             If Microsoft.VisualBasic.Left(lineText, 6) = "while(" Then
                 ' Inside an if, elseif or else, codes are buffered in IF_BOX and copied to A_COUNT
@@ -482,9 +480,9 @@ Partial Friend Class Form1
             ' subtracted, so only loops opened in the branch remain. Depth 0 becomes 100 and the
             ' end row gets 92. Example: 1,1,2,2,1 from the branch start becomes 100,100,1,1,100.
             If (Module1.L_COUNT2(pos) = 1 Or Module1.L_COUNT2(pos) = 2 Or Module1.L_COUNT2(pos) = 3) And (Module1.A_COUNT2(pos) = 24 Or Module1.A_COUNT2(pos) = 26 Or Module1.A_COUNT2(pos) = 27) Then
-                num = Module1.L_COUNT2(pos)
+                outerDepth = Module1.L_COUNT2(pos)
                 Do Until Module1.A_COUNT2(pos) = 44 Or Module1.A_COUNT2(pos) = 45
-                    Module1.L_COUNT2(pos) = CShort(Module1.L_COUNT2(pos) - num)
+                    Module1.L_COUNT2(pos) = CShort(Module1.L_COUNT2(pos) - outerDepth)
                     If Module1.L_COUNT2(pos) = 0 Then
                         Module1.L_COUNT2(pos) = 100
                     End If
@@ -497,9 +495,9 @@ Partial Friend Class Form1
         pos = 0
         Do
             If (Module1.L_COUNT3(pos) = 1 Or Module1.L_COUNT3(pos) = 2 Or Module1.L_COUNT3(pos) = 3) And (Module1.A_COUNT3(pos) = 24 Or Module1.A_COUNT3(pos) = 26 Or Module1.A_COUNT3(pos) = 27) Then
-                num = Module1.L_COUNT3(pos)
+                outerDepth = Module1.L_COUNT3(pos)
                 Do Until Module1.A_COUNT3(pos) = 44 Or Module1.A_COUNT3(pos) = 45
-                    Module1.L_COUNT3(pos) = CShort(Module1.L_COUNT3(pos) - num)
+                    Module1.L_COUNT3(pos) = CShort(Module1.L_COUNT3(pos) - outerDepth)
                     If Module1.L_COUNT3(pos) = 0 Then
                         Module1.L_COUNT3(pos) = 100
                     End If

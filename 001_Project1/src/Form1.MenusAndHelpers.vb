@@ -267,7 +267,7 @@ Partial Friend Class Form1
         Dim c As Integer
         Dim d As Integer
         Dim Moji As String
-        Dim i As String
+        Dim strChar As String
         Try
             If e.KeyCode = Keys.F1 Then
 
@@ -277,8 +277,8 @@ Partial Friend Class Form1
                 ' before the caret. When that character is itself a delimiter, c is moved one step
                 ' on so the forward scan starts after it.
                 For d = c To 1 Step -1
-                    i = Mid(Moji, d, 1)
-                    Select Case i
+                    strChar = Mid(Moji, d, 1)
+                    Select Case strChar
                         Case vbLf, vbCr, " ", "(", ")", ",", "<", ">"
                             d = d + 1
                             If c < d Then
@@ -293,8 +293,8 @@ Partial Friend Class Form1
                     d = 1
                 End If
                 For a = c To Len(Moji)
-                    i = Mid(Moji, a, 1)
-                    Select Case i
+                    strChar = Mid(Moji, a, 1)
+                    Select Case strChar
                         Case vbLf, vbCr, " ", "(", ")", ",", "<", ">", ""
                             a = a - 1
                             Exit For

@@ -133,20 +133,20 @@ Friend Class Form1
 	End Sub
 	
 	Private Sub Text1_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Text1.TextChanged
-		Dim Index As Short, maxIndex As Object
+		Dim prefixLength As Short, itemIndex As Integer
 		
 		' Keeps the caret at the end, also when Function_Show sets the text.
 		Text1.SelectionStart = Len(Text1.Text)
 		' Tries the longest prefix first; at length 0 every item matches, so a non-empty List1
 		' always gets a selection.
-		For Index = Len(Text1.Text) To 0 Step -1
-			For maxIndex = 0 To (List1.Items.Count - 1)
-				If VB.Left(Compatibility.VB6.Support.GetItemString(List1, maxIndex), Index) = VB.Left(Text1.Text, Index) Then
-					List1.SetSelected(maxIndex, True)
+		For prefixLength = Len(Text1.Text) To 0 Step -1
+			For itemIndex = 0 To List1.Items.Count - 1
+				If VB.Left(Compatibility.VB6.Support.GetItemString(List1, itemIndex), prefixLength) = VB.Left(Text1.Text, prefixLength) Then
+					List1.SetSelected(itemIndex, True)
 					GoTo Text1_Change_Exit
 				End If
-			Next maxIndex 
-		Next Index
+			Next itemIndex 
+		Next prefixLength
 Text1_Change_Exit: 
 		
 	End Sub
