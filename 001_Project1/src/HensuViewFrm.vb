@@ -59,7 +59,7 @@ Public Class HensuViewFrm
 
         For i = 0 To 5
             For j = 0 To HENSU_MAXCNT
-                strNam = CStr(D_NAME(0, i, j))  '大域固定のみ
+                strNam = D_NAME(0, i, j)  '大域固定のみ
                 ' An empty name ends the list for that type.
                 If strNam = "" Then Exit For
                 ' A name holding "[0]" starts an array whose elements follow in the table; any
@@ -88,7 +88,7 @@ Public Class HensuViewFrm
                             ' Elements are the consecutive entries whose name contains the
                             ' text before the first "[". The first entry without it ends the
                             ' array.
-                            If InStr(CStr(D_NAME(0, i, k)), Microsoft.VisualBasic.Left(strNam, Len(Mid(strNam, 1, InStr(strNam, "[") - 1)))) = 0 Then Exit Do
+                            If InStr(D_NAME(0, i, k), Microsoft.VisualBasic.Left(strNam, Len(Mid(strNam, 1, InStr(strNam, "[") - 1)))) = 0 Then Exit Do
                             Select Case i
                                 Case 0 : Hensu(HensuCnt).Value(k - j) = CStr(I_VALUE(0, k))
                                 Case 1 : Hensu(HensuCnt).Value(k - j) = CStr(F_VALUE(0, k))
@@ -105,7 +105,7 @@ Public Class HensuViewFrm
                         Loop
                         ' The listed name is built from the last element's name, and that same
                         ' text is the key Hensu_Show looks up.
-                        strNam = Soezi_Inc(CStr(D_NAME(0, i, k - 1)))
+                        strNam = Soezi_Inc(D_NAME(0, i, k - 1))
                         .Items.Add(strNam)
                         Hensu(HensuCnt).Name = strNam
                         HensuCnt += 1
@@ -140,10 +140,8 @@ Public Class HensuViewFrm
 
     '描画
     Public Sub Hensu_Show(ByVal strHensuName As String)
-        Dim max As Integer
-        max = HensuCnt - 1
         Dim i As Integer
-        For i = 0 To max
+        For i = 0 To HensuCnt - 1
             If Hensu(i).Name = strHensuName Then Exit For
         Next
         Dim c As Integer
@@ -250,9 +248,6 @@ Public Class HensuViewFrm
     ''' picked from the list.
     ''' </summary>
     Private Sub ComboBox1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles ComboBox1.KeyPress
-        Dim i As Short
-        i = Asc(e.KeyChar)
-        i = 0
-        If i = 0 Then e.Handled = True
+        e.Handled = True
     End Sub
 End Class

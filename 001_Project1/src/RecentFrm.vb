@@ -10,7 +10,7 @@ Public Class RecentFrm
     End Sub
 
     '－－－－－－－－－－－－－描画位置－－－－－－－－－－－－－－－－
-    Private Sub Form3_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub RecentFrm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Call ReLocate()
     End Sub
     'データ更新
