@@ -148,7 +148,7 @@ Partial Friend Class Form1
         Next i
         If i = 513 And j = 6 Then
             ' Not found returns the text "-1", not an empty string.
-            Address2HensuName = CStr(-1)
+            Address2HensuName = "-1"
         Else
             Address2HensuName = D_NAME(0, j, i)
         End If
@@ -530,8 +530,7 @@ L0:     MessageBox.Show("ファイルの読み込みに失敗しました", "フ
     End Function
 
     Private Function GetAppPath() As String
-        Dim path As String = System.IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly.Location)
-        Return path
+        Return System.IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly.Location)
     End Function
 
     ''' <summary>
@@ -539,7 +538,7 @@ L0:     MessageBox.Show("ファイルの読み込みに失敗しました", "フ
     ''' otherwise. "-1.5" gives 1, "12" gives 0, "1.2.3" gives -1, and an empty string gives -1.
     ''' </summary>
     Private Function CheckHensuKind(ByVal strText As String) As Integer
-        Dim 変数名 As String
+        Dim strChar As String
         Dim i As Integer
         Dim intCnt As Integer
         Dim intFlug As Integer
@@ -548,8 +547,8 @@ L0:     MessageBox.Show("ファイルの読み込みに失敗しました", "フ
         intCnt = 0
         For i = 0 To Len(strText) - 1
 
-            変数名 = Mid(strText, i + 1, 1)
-            Select Case Asc(LCase(変数名))
+            strChar = Mid(strText, i + 1, 1)
+            Select Case Asc(LCase(strChar))
                 ' 特殊文字
                 Case 45  ' -
                     If intFlug = -1 Then
@@ -604,7 +603,7 @@ L0:     MessageBox.Show("ファイルの読み込みに失敗しました", "フ
         If FileName = "" Then
             Me.Text = APPNAME
         Else
-            Me.Text = "Cインタプリタ（可視化） - " & FileName
+            Me.Text = APPNAME & " - " & FileName
         End If
     End Sub
     Private Sub Mnu_File_Open_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Mnu_File_Open.Click
