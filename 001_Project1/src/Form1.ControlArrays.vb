@@ -3,7 +3,6 @@ Option Explicit On
 
 Imports VB = Microsoft.VisualBasic
 Imports VB6 = Microsoft.VisualBasic.Compatibility.VB6
-Imports Microsoft.Win32
 
 Partial Friend Class Form1
 	Inherits System.Windows.Forms.Form

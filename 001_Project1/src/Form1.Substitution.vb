@@ -2,11 +2,8 @@ Option Strict Off
 Option Explicit On
 Imports VB = Microsoft.VisualBasic
 Imports Microsoft.VisualBasic.Compatibility
-Imports System.Drawing.Imaging
 Partial Friend Class Form1
 	Inherits System.Windows.Forms.Form
-#Region "フォームの作成"
-#End Region
 
     Private Sub Substitution(ByVal a As String, Optional ByVal intCounter As Integer = 0)
         Dim Hensu As String '変数名
