@@ -245,7 +245,7 @@ Partial Friend Class Form1
 									.Label4(k).Text = CStr(pointer(k)) & "番地" 'データの割り当て
 								Next
 							Else
-								For k = 0 To (CInt(hairetsu_size) * CInt(hairetsu_size2) - 1)
+								For k = 0 To CInt(hairetsu_size) * CInt(hairetsu_size2) - 1
 									.Label4(k).Text = CStr(pointer(k)) & "番地" 'データの割り当て
 								Next
 							End If

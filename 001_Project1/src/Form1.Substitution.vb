@@ -284,7 +284,7 @@ Partial Friend Class Form1
 
                     End If
 
-                    HensuFrm(i).Label1(k).Text = CStr(buf)
+                    HensuFrm(i).Label1(k).Text = buf
                     HensuFrm(i).Picture1(k).Image = Imagelist4(1)
                     ' The memory address comes from the label text with "番地" removed, so "100番地"
                     ' gives 100.
