@@ -13,7 +13,7 @@ Partial Friend Class Form1
 		Dim compound_end As String
 		Dim inputtext As String
 		Dim factor2 As Integer
-		Dim strkun As String
+		Dim strChar As String
 		Dim factor As String
 		Dim Input As String
 		Dim strPrintf As String = ""
@@ -62,12 +62,12 @@ Partial Friend Class Form1
 			' Pointer slot, and anything else is appended to the current name. Parsing stops at
 			' ")".
 			Do 
-				strkun = VB.Left(factor, 1)
-				If strkun = ")" Then Exit Do
-				If strkun = "&" Then
+				strChar = VB.Left(factor, 1)
+				If strChar = ")" Then Exit Do
+				If strChar = "&" Then
 					factor2 = factor2 - 1
 					factor = VB.Right(factor, factor2)
-				ElseIf strkun = "," Then 
+				ElseIf strChar = "," Then 
 					factor2 = factor2 - 1
 					factor = VB.Right(factor, factor2)
 					i = i + 1
@@ -173,7 +173,7 @@ Partial Friend Class Form1
 		
 		Dim i As Integer
 		Dim strPointer(100) As String
-		Dim Pointer As String
+		Dim strFormat As String
 		Dim Output As String
 		Dim strChar As String
 		Dim a As String
@@ -239,16 +239,16 @@ Partial Friend Class Form1
 				End If 
 			Loop While d > 0
 			
-			Pointer = Mid(strText, 1, InStrRev(strText, """") - 1)
+			strFormat = Mid(strText, 1, InStrRev(strText, """") - 1)
 		Else 
-			Pointer = Mid(strText, 1, InStrRev(strText, """") - 1)
+			strFormat = Mid(strText, 1, InStrRev(strText, """") - 1)
 		End If 
 		
 		c = 0
-		d = Len(Pointer)
+		d = Len(strFormat)
 		For i = 1 To d Step 1
 			If i < d Then
-				compound_end = Mid(Pointer, i, 2)
+				compound_end = Mid(strFormat, i, 2)
 				If compound_end = "%d" Then
 					If VB.Left(strPointer(c), 1) = "'" Then
 						Call ErrorMessage("文字は代入できません")
@@ -290,11 +290,11 @@ Partial Friend Class Form1
 					strPrintf = strPrintf & vbTab
 					i = i + 1
 				Else 
-					strPrintf = strPrintf & Mid(Pointer, i, 1)
+					strPrintf = strPrintf & Mid(strFormat, i, 1)
 				End If 
 			Else
 				' The final character has no pair to test, so it is appended directly.
-				strPrintf = strPrintf & VB.Right(Pointer, 1)
+				strPrintf = strPrintf & VB.Right(strFormat, 1)
 			End If 
 		Next 
 		Picture13.BackgroundImage = Nothing
